@@ -7,6 +7,6 @@ Partial Class _Default
         ES = New SendEmail   'make new instance '
         ' Visitor fields are HTML-encoded because the body is HTML joined by <br />; the date uses
         ' server local time and culture.
-        ES.Sender("Noreply@contoso.example", "NoReply", "YOUR_SMTP_PASSWORD", "Info@contoso.example", "Date & Time : " & Now.ToString & "<br />From : " & Server.HtmlEncode(txtName.Value.ToString) & "<br />Email : " & Server.HtmlEncode(txtEmail.Value.ToString) & "<br />Phone : " & Server.HtmlEncode(txtTel.Value.ToString) & "<br />Message : <br />" & Server.HtmlEncode(txtMessage.Value.ToString), "BİZE ULAŞIN", "")
+        ES.Sender("Noreply@contoso.example", "NoReply", "YOUR_SMTP_PASSWORD", "Info@contoso.example", "Date & Time : " & Now.ToString & "<br />From : " & Server.HtmlEncode(txtName.Value) & "<br />Email : " & Server.HtmlEncode(txtEmail.Value) & "<br />Phone : " & Server.HtmlEncode(txtTel.Value) & "<br />Message : <br />" & Server.HtmlEncode(txtMessage.Value), "BİZE ULAŞIN", "")
     End Sub
 End Class
